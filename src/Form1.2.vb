@@ -657,6 +657,22 @@ Partial Public Class Form1
     End Sub
 
 
+    'Set the world side from the connected file's name and close a Locations window listing the other side
+    Private Sub UpdateWorld(ByVal fromFile As Boolean)
+
+        If fromFile Then
+            If file_name.ToLower.IndexOf("dark") = -1 Then
+                rbCloud.Checked = True
+            Else
+                rbDark.Checked = True
+            End If
+        End If
+
+        frmLoc.Close()
+
+    End Sub
+
+
     'List the characters found in the save file
     Private Sub ReadChars(Optional ByVal current_index As Integer = 0)
 

@@ -10,6 +10,11 @@ Partial Public Class Form1
     Private file_name As String
     Private connected As Boolean
     Private Const posWeapon As Integer = 166
+    Private Const posArmor As Integer = 202
+    Private Const posAcc As Integer = 238
+    Private Const posMisc As Integer = 274
+    Private zeroByteArray(9) As Byte
+    Private Const version As String = "v0.9.2 (2/24/16)"
 #End Region
 
 
@@ -185,9 +190,9 @@ Partial Public Class Form1
 
 #End Region
 
-    Public locArray() As String
-    Public locCArray() As String
-    Public offsetArray(,) As Byte
+    Public locArray(128) As String
+    Public locCArray(84) As String
+    Public offsetArray(128, 1) As Byte
 
     Private Sub PopulateCloudsArray()
         locCArray(0) = "A1"
@@ -536,6 +541,25 @@ Partial Public Class Form1
 
 
         ValidatePosition(posWeapon)
+    End Sub
+
+    'Pack the nine 4-byte slots at charOffset + position: filled slots (item byte 1 not zero) keep their order at the top
+    Private Sub ValidatePosition(ByVal position As Integer)
+        Dim offset As Integer = charOffset + position
+        Dim filled As Integer = 0
+        For slot As Integer = 0 To 8
+            If dataArray(offset + slot * 4 + 1) <> zeroByte Then
+                Array.Copy(dataArray, offset + slot * 4, dataArray, offset + filled * 4, 4)
+                filled += 1
+            End If
+        Next
+        For slot As Integer = filled To 8
+            Array.Copy(zeroByteArray, 0, dataArray, offset + slot * 4, 4)
+        Next
+
+        runningUpdate = True
+        ReadWeapons()
+        runningUpdate = False
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
