@@ -118,7 +118,7 @@ Partial Public Class Form1
 
 
     'Read contents of save file and load into data array for processing
-    Private Sub ReadSaveFile(ByVal file_name As String)
+    Private Sub ReadSaveFile(ByVal file_name As String, Optional ByVal current_index As Integer = 0)
 
         'Defining additional variables
         Dim cloud_filename As String
@@ -181,7 +181,7 @@ Partial Public Class Form1
             Me.UnlockForm()
 
             'Immediately list character names in the drop-down list after loading the contents
-            ReadChars()
+            ReadChars(current_index)
 
             'Build dialogue options + names
             ReadGeneral()
@@ -761,6 +761,32 @@ Partial Public Class Form1
     Private Sub btnConnect_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.MouseEnter
         prevMessage = tbStatus.Text
         tbStatus.Text = "<Open Save File>"
+    End Sub
+
+    'Button enter events for the other buttons, the auto commit box and the new name box
+    Private Sub btnReRead_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReRead.MouseEnter
+        prevMessage = tbStatus.Text
+        tbStatus.Text = "<Re-read Save File>"
+    End Sub
+    Private Sub btnAbout_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.MouseEnter
+        prevMessage = tbStatus.Text
+        tbStatus.Text = "<About This Program>"
+    End Sub
+    Private Sub btnExit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.MouseEnter
+        prevMessage = tbStatus.Text
+        tbStatus.Text = "<Exit Program>"
+    End Sub
+    Private Sub btnClear_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.MouseEnter
+        prevMessage = tbStatus.Text
+        tbStatus.Text = "<Clear New Name Box>"
+    End Sub
+    Private Sub chkAuto_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAuto.MouseEnter
+        prevMessage = tbStatus.Text
+        tbStatus.Text = "<Commit Changes on Exit>"
+    End Sub
+    Private Sub tbNewName_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbNewName.MouseEnter
+        prevMessage = tbStatus.Text
+        tbStatus.Text = "<Rename Selected Character>"
     End Sub
 
     Private Sub cbChar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbChar.SelectedIndexChanged

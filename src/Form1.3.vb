@@ -579,6 +579,36 @@ Partial Public Class Form1
         My.Forms.frmLoc.Show()
     End Sub
 
+    Private Sub btnLocMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLocMap.Click
+        My.Forms.frmLocMaps.Show()
+    End Sub
+
+    Private Sub btnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.Click
+        My.Forms.frmAbout.ShowDialog()
+    End Sub
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+
+    'Copy a character, then read the selected one again so its tabs show what was copied onto it
+    Private Sub btnCopyChar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyChar.Click
+        My.Forms.frmCopy.ShowDialog()
+        cbChar_SelectedIndexChanged(sender, e)
+    End Sub
+
+    'Read the connected file again, dropping uncommitted edits and keeping the selected character
+    Private Sub btnReRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReRead.Click
+        runningUpdate = True
+        ReadSaveFile(file_name, cbChar.SelectedIndex)
+        runningUpdate = False
+    End Sub
+
+    Private Sub rbCloud_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCloud.CheckedChanged, rbDark.CheckedChanged
+        If runningUpdate Then Exit Sub
+        UpdateWorld(False)
+    End Sub
+
     Private Sub dgSkill_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgSkill.CellValueChanged
         If runningUpdate Then Exit Sub
         Dim offset As Integer = charOffset + 39
@@ -648,6 +678,80 @@ Partial Public Class Form1
             End If
         Next
     End Sub
+
+    Private Sub dgStats_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgStats.CellValueChanged
+        If runningUpdate Then Exit Sub
+        Dim row As Integer = e.RowIndex
+        Dim value As Integer = CorrectCell(dgStats.Rows(row).Cells(1), dgStats.Rows(row).Cells(2).Value)
+        If row < 7 Then
+            dataArray(charOffset + 20 + row * 2) = value
+        ElseIf row = 7 Then 'Level, the Int16 that ReadStats reads
+            System.BitConverter.GetBytes(Convert.ToInt16(value)).CopyTo(dataArray, charOffset + 35)
+        Else
+            dataArray(charOffset + 38) = value
+        End If
+    End Sub
+
+    Private Sub dgConditions_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConditions.CellValueChanged
+        If runningUpdate Then Exit Sub
+        dataArray(charOffset + 335 + e.RowIndex) = Convert.ToByte(dgConditions.Rows(e.RowIndex).Cells(1).Value)
+    End Sub
+
+    Private Sub dgConditionsExt_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConditionsExt.CellValueChanged
+        If runningUpdate Then Exit Sub
+        dataArray(charOffset + 323 + e.RowIndex) = CorrectCell(dgConditionsExt.Rows(e.RowIndex).Cells(1), dgConditionsExt.Rows(e.RowIndex).Cells(2).Value)
+    End Sub
+
+    'HP and SP are written while the box holds a whole number from 0 to 32767
+    Private Sub tbHP_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbHP.TextChanged, tbSP.TextChanged
+        If runningUpdate Then Exit Sub
+        Dim value As Int16
+        If Int16.TryParse(sender.Text, value) AndAlso value >= 0 Then
+            System.BitConverter.GetBytes(value).CopyTo(dataArray, charOffset + If(sender Is tbHP, 342, 344))
+        End If
+    End Sub
+
+    Private Sub tbHP_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbHP.Leave, tbSP.Leave
+        sender.Text = CStr(CorrectValue(sender.Text, Short.MaxValue))
+    End Sub
+
+    'Armor and accessory slots: item to byte 1, attribute to byte 0, broken (128) and cursed (64) beside the low six bits of byte 2
+    Private Sub dgArmor_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgArmor.CellValueChanged, dgAcces.CellValueChanged
+        If runningUpdate Then Exit Sub
+        Dim cells As DataGridViewCellCollection = sender.Rows(e.RowIndex).Cells
+        Dim offset As Integer = charOffset + If(sender Is dgArmor, posArmor, posAcc) + e.RowIndex * 4
+        dataArray(offset + 1) = ItemIndex(cells(0))
+        dataArray(offset) = ItemIndex(cells(1))
+        dataArray(offset + 2) = (dataArray(offset + 2) And 63) + Convert.ToByte(cells(2).Value) * 128 + Convert.ToByte(cells(3).Value) * 64
+    End Sub
+
+    'Misc slots: item to byte 0, attribute to byte 1, broken (128) and cursed (64) plus the charges in byte 2
+    Private Sub dgMisc_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgMisc.CellValueChanged
+        If runningUpdate Then Exit Sub
+        Dim cells As DataGridViewCellCollection = dgMisc.Rows(e.RowIndex).Cells
+        Dim offset As Integer = charOffset + posMisc + e.RowIndex * 4
+        dataArray(offset) = ItemIndex(cells(0))
+        dataArray(offset + 1) = ItemIndex(cells(1))
+        dataArray(offset + 2) = Convert.ToByte(cells(3).Value) * 128 + Convert.ToByte(cells(4).Value) * 64 + CorrectCell(cells(2), 63)
+    End Sub
+
+    Private Function ItemIndex(ByVal cboCell As DataGridViewComboBoxCell) As Byte
+        Return Convert.ToByte(cboCell.Items.IndexOf(cboCell.Value))
+    End Function
+
+    'Typed values are corrected as in dgGeneral_CellValueChanged: empty or not numeric gives 0, else held within 0 and max
+    Private Function CorrectValue(ByVal value As Object, ByVal max As Integer) As Integer
+        If Not IsNumeric(value) Then Return 0
+        Return Math.Max(0, Math.Min(max, CDbl(value)))
+    End Function
+
+    'The corrected value is shown in its cell without raising the write-back again
+    Private Function CorrectCell(ByVal cell As DataGridViewCell, ByVal max As Integer) As Integer
+        CorrectCell = CorrectValue(cell.Value, max)
+        runningUpdate = True
+        cell.Value = CorrectCell
+        runningUpdate = False
+    End Function
 
 #End Region
 

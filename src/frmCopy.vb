@@ -93,7 +93,7 @@ Public Class frmCopy
         End If
 
         If cbMisc.Checked Then
-            CopyVals(238, 9, 3, 4)
+            CopyVals(274, 9, 3, 4)
             done += 1
         End If
 
