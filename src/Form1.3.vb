@@ -636,7 +636,8 @@ Partial Public Class Form1
         End If
 
         Dim temp As Int16 = Convert.ToInt16(Convert.ToDouble(dgResist.Rows(row).Cells(1).Value))
-        dgResist.Rows(row).Cells(1).Value = temp
+        'Mono raises CellValueChanged again even for an equal value, so only a different one is set
+        If Not temp.Equals(dgResist.Rows(row).Cells(1).Value) Then dgResist.Rows(row).Cells(1).Value = temp
         If dgResist.Rows(row).Cells(1).Value < 0 Then
             dgResist.Rows(row).Cells(1).Value = 0
             temp = 0
