@@ -764,29 +764,16 @@ Partial Public Class Form1
     End Sub
 
     'Button enter events for the other buttons, the auto commit box and the new name box
-    Private Sub btnReRead_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReRead.MouseEnter
+    Private Sub btnAbout_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.MouseEnter, btnClear.MouseEnter, btnExit.MouseEnter, btnReRead.MouseEnter, chkAuto.MouseEnter, tbNewName.MouseEnter
         prevMessage = tbStatus.Text
-        tbStatus.Text = "<Re-read Save File>"
-    End Sub
-    Private Sub btnAbout_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.MouseEnter
-        prevMessage = tbStatus.Text
-        tbStatus.Text = "<About This Program>"
-    End Sub
-    Private Sub btnExit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.MouseEnter
-        prevMessage = tbStatus.Text
-        tbStatus.Text = "<Exit Program>"
-    End Sub
-    Private Sub btnClear_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.MouseEnter
-        prevMessage = tbStatus.Text
-        tbStatus.Text = "<Clear New Name Box>"
-    End Sub
-    Private Sub chkAuto_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAuto.MouseEnter
-        prevMessage = tbStatus.Text
-        tbStatus.Text = "<Commit Changes on Exit>"
-    End Sub
-    Private Sub tbNewName_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbNewName.MouseEnter
-        prevMessage = tbStatus.Text
-        tbStatus.Text = "<Rename Selected Character>"
+        Select Case sender.Name
+            Case "btnAbout" : tbStatus.Text = "<About This Program>"
+            Case "btnClear" : tbStatus.Text = "<Clear New Name Box>"
+            Case "btnExit" : tbStatus.Text = "<Exit Program>"
+            Case "btnReRead" : tbStatus.Text = "<Re-read Save File>"
+            Case "chkAuto" : tbStatus.Text = "<Commit Changes on Exit>"
+            Case "tbNewName" : tbStatus.Text = "<Rename Selected Character>"
+        End Select
     End Sub
 
     Private Sub cbChar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbChar.SelectedIndexChanged
