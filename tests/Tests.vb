@@ -42,6 +42,8 @@ Module Tests
 
     Sub Run(ByVal name As String, ByVal test As Action)
         current = name
+        pending.ForEach(Sub(t) t.Stop()) 'answers a failed test left waiting
+        pending.Clear()
         Try
             test()
             passed += 1
@@ -70,8 +72,10 @@ Module Tests
     End Sub
 
     'Acts on the next modal window once it is shown, as its user would
+    Private pending As New List(Of Timer)
     Sub WhenShown(ByVal act As Action(Of Form))
         Dim t As New Timer With {.Interval = 50}
+        pending.Add(t)
         AddHandler t.Tick, Sub()
                                Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                If dialog Is Nothing Then Return
@@ -274,10 +278,15 @@ Module Tests
 
     Sub ExitAutoCommits()
         Dim path As String = ConnectedToMaxi()
-        Win.dgGeneral.Rows(4).Cells(1).Value = "77"
-        Same(True, Win.chkAuto.Checked, "Auto Commit ticked")
-        Win.btnExit.PerformClick()
-        Same(77, File.ReadAllBytes(path)(14823), "food")
+        Dim window = Win
+        window.dgGeneral.Rows(4).Cells(1).Value = "77"
+        window.chkAuto.Checked = False
+        WhenShown(Sub(box) Click(box, "Cancel"))
+        window.btnExit.PerformClick()
+        Same("False 40", window.IsDisposed & " " & File.ReadAllBytes(path)(14823), "unticked, Cancel keeps the window and the file")
+        window.chkAuto.Checked = True
+        window.btnExit.PerformClick()
+        Same("True 77", window.IsDisposed & " " & File.ReadAllBytes(path)(14823), "ticked, Exit closes and writes")
     End Sub
 
     Sub ReReadDropsEdits()
