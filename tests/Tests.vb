@@ -164,6 +164,11 @@ Module Tests
         Return String.Join(",", Enumerable.Range(0, before.Length).Where(Function(i) before(i) <> Win.dataArray(i)))
     End Function
 
+    'A grid row's cell values from a column on, joined by "|"
+    Function RowText(ByVal row As DataGridViewRow, Optional ByVal first As Integer = 0) As String
+        Return String.Join("|", row.Cells.Cast(Of DataGridViewCell).Skip(first).Select(Function(c) CStr(c.Value)))
+    End Function
+
     Sub ChooseAgain()
         Win.cbChar.SelectedIndex = 0
         Win.cbChar.SelectedIndex = 1
@@ -199,10 +204,10 @@ Module Tests
         Same(True, Win.dgGuild.Rows(2).Cells(1).Value, "Lakeside guild")
         Same(6, Win.dgConditionsExt.Rows(0).Cells(1).Value, "Cursed level")
         Same(80, Win.tbHP.Text, "HP")
-        Same("Broad Sword (1h)|Fiery (fire)|Golem Smasher|True|True", String.Join("|", Win.dgWeapon.Rows(2).Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(c) CStr(c.Value))), "weapon 3")
-        Same("Helm|Pyric (fire)|True|False", String.Join("|", Win.dgArmor.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value))), "armor")
+        Same("Broad Sword (1h)|Fiery (fire)|Golem Smasher|True|True", RowText(Win.dgWeapon.Rows(2), 1), "weapon 3")
+        Same("Helm|Pyric (fire)|True|False", RowText(Win.dgArmor.Rows(0)), "armor")
         Same("Ring", Win.dgAcces.Rows(0).Cells(0).Value, "accessory")
-        Same("Wand|Magic Arrows|5|False|True", String.Join("|", Win.dgMisc.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value))), "misc")
+        Same("Wand|Magic Arrows|5|False|True", RowText(Win.dgMisc.Rows(0)), "misc")
     End Sub
 
     Sub CommitWrites()
@@ -405,8 +410,8 @@ Module Tests
         Same(String.Join(",", {204, 206, 207, 208, 239}.Select(Function(o) Maxi + o)), Changed(before), "changed bytes")
         Same("5|16 10 64|10", String.Join("|", Win.dataArray(Maxi + 204), String.Join(" ", Win.dataArray.Skip(Maxi + 206).Take(3)), Win.dataArray(Maxi + 239)), "values")
         ChooseAgain()
-        Same("Helm|Pyric (fire)|False|False", String.Join("|", Win.dgArmor.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value))), "armor 1 shown")
-        Same("Boots|Icy (cold)|False|True", String.Join("|", Win.dgArmor.Rows(1).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value))), "armor 2 shown")
+        Same("Helm|Pyric (fire)|False|False", RowText(Win.dgArmor.Rows(0)), "armor 1 shown")
+        Same("Boots|Icy (cold)|False|True", RowText(Win.dgArmor.Rows(1)), "armor 2 shown")
         Same("Amulet", Win.dgAcces.Rows(0).Cells(0).Value, "accessory shown")
     End Sub
 
@@ -420,7 +425,7 @@ Module Tests
         Same(String.Join(",", {274, 275, 276}.Select(Function(o) Maxi + o)), Changed(before), "changed bytes")
         Same("5 1 201", String.Join(" ", Win.dataArray.Skip(Maxi + 274).Take(3)), "slot")
         ChooseAgain()
-        Same("Orb|Light|9|True|True", String.Join("|", Win.dgMisc.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value))), "shown again")
+        Same("Orb|Light|9|True|True", RowText(Win.dgMisc.Rows(0)), "shown again")
     End Sub
 
     Sub Corrections()
