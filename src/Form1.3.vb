@@ -635,17 +635,15 @@ Partial Public Class Form1
             dgResist.Rows(row).Cells(1).Value = 0
         End If
 
-        Dim temp As Int16 = Convert.ToInt16(Convert.ToDouble(dgResist.Rows(row).Cells(1).Value))
-        'Mono raises CellValueChanged again even for an equal value, so only a different one is set
-        If Not temp.Equals(dgResist.Rows(row).Cells(1).Value) Then dgResist.Rows(row).Cells(1).Value = temp
         If dgResist.Rows(row).Cells(1).Value < 0 Then
             dgResist.Rows(row).Cells(1).Value = 0
-            temp = 0
         End If
         If dgResist.Rows(row).Cells(1).Value > Short.MaxValue Then
             dgResist.Rows(row).Cells(1).Value = Short.MaxValue
-            temp = Short.MaxValue
         End If
+        Dim temp As Int16 = Convert.ToInt16(Convert.ToDouble(dgResist.Rows(row).Cells(1).Value))
+        'Mono raises CellValueChanged again even for an equal value, so only a different one is set
+        If Not temp.Equals(dgResist.Rows(row).Cells(1).Value) Then dgResist.Rows(row).Cells(1).Value = temp
 
         bytes = System.BitConverter.GetBytes(temp)
 
@@ -734,6 +732,13 @@ Partial Public Class Form1
         dataArray(offset) = ItemIndex(cells(0))
         dataArray(offset + 1) = ItemIndex(cells(1))
         dataArray(offset + 2) = Convert.ToByte(cells(3).Value) * 128 + Convert.ToByte(cells(4).Value) * 64 + CorrectCell(cells(2), 63)
+    End Sub
+
+    'Mono parses typed text as the type of the value a cell holds, so a cell holds its value as text while it is edited
+    Private Sub dgGeneral_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgGeneral.CellBeginEdit, dgStats.CellBeginEdit, dgConditionsExt.CellBeginEdit, dgResist.CellBeginEdit
+        runningUpdate = True
+        sender.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = CStr(sender.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
+        runningUpdate = False
     End Sub
 
     Private Function ItemIndex(ByVal cboCell As DataGridViewComboBoxCell) As Byte

@@ -9,7 +9,7 @@ Public Class frmLoc
         'it is supressed while the form is being populated
         'or if we couldn't find a location it doesn't try to update
         'the general screen
-        If locRunningUpdate Then Exit Sub
+        If locRunningUpdate Or dgfrmLoc.SelectedCells.Count = 0 Then Exit Sub
         Dim tmploc As Integer
         ' Cells map to 1-based location numbers row by row, ten per row: row 2, column 3 gives 24.
         tmploc = dgfrmLoc.SelectedCells.Item(0).RowIndex * 10 + _

@@ -108,8 +108,17 @@ Module Tests
     End Sub
 
     'Raises a control's mouse or focus event as Windows Forms does
-    Sub Raise(ByVal control As Control, ByVal handler As String)
-        GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    Sub Raise(ByVal control As Control, ByVal handler As String, Optional ByVal args As EventArgs = Nothing)
+        GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {If(args, EventArgs.Empty)})
+    End Sub
+
+    'Types into a grid's value cell as its user does: select it, begin editing, type, press Enter
+    Sub Type(ByVal grid As DataGridView, ByVal row As Integer, ByVal text As String)
+        grid.CurrentCell = grid(1, row)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.EndEdit()
+        Same(False, grid.IsCurrentCellInEditMode, grid.Name & " row " & row & " still in edit")
     End Sub
 
     'A save file: names at 3585 + n * 354, the General rows at their offsets, and Maxi's and Crag's character bytes
@@ -340,12 +349,13 @@ Module Tests
     End Sub
 
     Sub LocationPick()
-        ConnectedToMaxi()
+        ConnectedToMaxi("xeen1.sav")
         Win.btnLoc.PerformClick()
         Dim locations = Global.XeenSGE.My.MyProject.Forms.frmLoc
         Same(8, locations.dgfrmLoc.CurrentCell.ColumnIndex, "location 29's column")
-        locations.dgfrmLoc.CurrentCell = locations.dgfrmLoc(3, 2)
-        Same(24, Win.dataArray(14218), "location")
+        Dim winterkill = locations.dgfrmLoc.GetCellDisplayRectangle(1, 3, False)
+        Raise(locations.dgfrmLoc, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, winterkill.X + 5, winterkill.Y + 5, 0))
+        Same("Winterkill 32 32", locations.dgfrmLoc.CurrentCell.Value & " " & Win.dgGeneral.Rows(2).Cells(1).Value & " " & Win.dataArray(14218), "location")
         locations.btnClose.PerformClick()
     End Sub
 
@@ -430,12 +440,17 @@ Module Tests
 
     Sub Corrections()
         ConnectedToMaxi()
-        Win.dgStats.Rows(0).Cells(1).Value = ""
-        Same("0 0", Win.dgStats.Rows(0).Cells(1).Value & " " & Win.dataArray(Maxi + 20), "empty Might")
-        Win.dgStats.Rows(1).Cells(1).Value = "300"
-        Same("255 255", Win.dgStats.Rows(1).Cells(1).Value & " " & Win.dataArray(Maxi + 22), "Intellect over Max")
-        Win.dgConditionsExt.Rows(0).Cells(1).Value = "-4"
-        Same("0 0", Win.dgConditionsExt.Rows(0).Cells(1).Value & " " & Win.dataArray(Maxi + 323), "negative level")
+        Type(Win.dgGeneral, 0, "300")
+        Type(Win.dgGeneral, 4, "")
+        Same("255 0 255 0", Win.dgGeneral.Rows(0).Cells(1).Value & " " & Win.dgGeneral.Rows(4).Cells(1).Value & " " & Win.dataArray(14216) & " " & Win.dataArray(14823), "Position X over Max, empty Food")
+        Type(Win.dgStats, 0, "300")
+        Type(Win.dgStats, 0, "abc")
+        Same("0 0", Win.dgStats.Rows(0).Cells(1).Value & " " & Win.dataArray(Maxi + 20), "Might over Max, then not numeric")
+        Type(Win.dgConditionsExt, 2, "abc")
+        Type(Win.dgConditionsExt, 0, "-4")
+        Same("0 0 0 0", Win.dgConditionsExt.Rows(2).Cells(1).Value & " " & Win.dataArray(Maxi + 325) & " " & Win.dgConditionsExt.Rows(0).Cells(1).Value & " " & Win.dataArray(Maxi + 323), "Weak not numeric, negative Cursed")
+        Type(Win.dgResist, 1, "40000")
+        Same("32767 32767", Win.dgResist.Rows(1).Cells(1).Value & " " & BitConverter.ToInt16(Win.dataArray, Maxi + 313), "Cold over Max")
         Win.dgMisc.Rows(0).Cells(2).Value = "100"
         Same("63 127", Win.dgMisc.Rows(0).Cells(2).Value & " " & Win.dataArray(Maxi + 276), "charges over 63")
         Win.tbHP.Text = "40000"
