@@ -735,7 +735,9 @@ Partial Public Class Form1
     End Sub
 
     'Mono parses typed text as the type of the value a cell holds, so a cell holds its value as text while it is edited
-    Private Sub dgGeneral_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgGeneral.CellBeginEdit, dgStats.CellBeginEdit, dgConditionsExt.CellBeginEdit, dgResist.CellBeginEdit
+    '(in dgMisc only Charges: its combo and check boxes keep their values)
+    Private Sub dgGeneral_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgGeneral.CellBeginEdit, dgStats.CellBeginEdit, dgConditionsExt.CellBeginEdit, dgResist.CellBeginEdit, dgMisc.CellBeginEdit
+        If sender Is dgMisc And e.ColumnIndex <> 2 Then Exit Sub
         runningUpdate = True
         sender.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = CStr(sender.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
         runningUpdate = False

@@ -113,8 +113,8 @@ Module Tests
     End Sub
 
     'Types into a grid's value cell as its user does: select it, begin editing, type, press Enter
-    Sub Type(ByVal grid As DataGridView, ByVal row As Integer, ByVal text As String)
-        grid.CurrentCell = grid(1, row)
+    Sub Type(ByVal grid As DataGridView, ByVal row As Integer, ByVal text As String, Optional ByVal column As Integer = 1)
+        grid.CurrentCell = grid(column, row)
         grid.BeginEdit(True)
         grid.EditingControl.Text = text
         grid.EndEdit()
@@ -451,8 +451,15 @@ Module Tests
         Same("0 0 0 0", Win.dgConditionsExt.Rows(2).Cells(1).Value & " " & Win.dataArray(Maxi + 325) & " " & Win.dgConditionsExt.Rows(0).Cells(1).Value & " " & Win.dataArray(Maxi + 323), "Weak not numeric, negative Cursed")
         Type(Win.dgResist, 1, "40000")
         Same("32767 32767", Win.dgResist.Rows(1).Cells(1).Value & " " & BitConverter.ToInt16(Win.dataArray, Maxi + 313), "Cold over Max")
-        Win.dgMisc.Rows(0).Cells(2).Value = "100"
-        Same("63 127", Win.dgMisc.Rows(0).Cells(2).Value & " " & Win.dataArray(Maxi + 276), "charges over 63")
+        Win.TabControl1.SelectedTab = Win.tabMisc
+        Dim broken = Win.dgMisc.GetCellDisplayRectangle(3, 0, False)
+        For Each handler In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+            Raise(Win.dgMisc, handler, New MouseEventArgs(MouseButtons.Left, 1, broken.X + broken.Width \ 2, broken.Y + broken.Height \ 2, 0))
+        Next
+        Type(Win.dgMisc, 0, "300", 2)
+        Same("63 255", Win.dgMisc.Rows(0).Cells(2).Value & " " & Win.dataArray(Maxi + 276), "Broken? clicked, charges over 63")
+        Type(Win.dgMisc, 0, "", 2)
+        Same("0 192", Win.dgMisc.Rows(0).Cells(2).Value & " " & Win.dataArray(Maxi + 276), "charges empty")
         Win.tbHP.Text = "40000"
         Same(80, BitConverter.ToInt16(Win.dataArray, Maxi + 342), "HP kept while over 32767")
         Raise(Win.tbHP, "OnLeave")
