@@ -141,6 +141,9 @@ Partial Public Class Form1
             ' than on the file.
             ReDim dataArray(CInt(data_reader.BaseStream.Length() - 1))
             dataArray = data_reader.ReadBytes(CInt(data_reader.BaseStream.Length()))
+            ' The party and the General rows are read at fixed offsets, the last of them the 4 bytes
+            ' of Gems (bank), so a shorter file is refused here.
+            If dataArray.Length < dgGeneral.Rows(8).Cells(3).Value + 4 Then Throw New IO.InvalidDataException("The file is too short to be a save file.")
             tbStatus.Text = "Connected to file: " + file_name
 
             'Diagnostic code to make reading through both binary files on the 360 console easier
@@ -158,12 +161,12 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            'If an exception occurs, report error to the user and lock form modifications again
+            'If an exception occurs, lock form modifications again and report error to the user
             connected = False
+            Me.LockForm()
             tbStatus.Text = "Error reading file:" & vbNewLine & ex.Message & vbNewLine & _
             "Please connect to a save file."
             prevMessage = tbStatus.Text
-            Me.LockForm()
 
         End Try
 
@@ -183,8 +186,8 @@ Partial Public Class Form1
             'Immediately list character names in the drop-down list after loading the contents
             ReadChars(current_index)
 
-            'Build dialogue options + names
-            ReadGeneral()
+            'Build dialogue options + names, unless ReadChars found no characters and locked the form
+            If connected Then ReadGeneral()
         End If
 
     End Sub

@@ -241,8 +241,8 @@ Partial Public Class Form1
         locCArray(43) = "Cave of Illusion 3"
         locCArray(44) = "Cave of Illusion 4"
         locCArray(45) = "Volcano Cave 1" 'VializCave is 46-48
-        locCArray(46) = "Volcano Cave 1"
-        locCArray(47) = "Volcano Cave 1"
+        locCArray(46) = "Volcano Cave 2"
+        locCArray(47) = "Volcano Cave 3"
         locCArray(48) = "Volcano Cave 4 (Shangri-La)"
         locCArray(49) = "Dragon Cave"
         locCArray(50) = "Witch Tower, Lvl 1" 'WiTower is 51-53
@@ -489,7 +489,12 @@ Partial Public Class Form1
             binWriter.Close()
             outFile.Close()
         Catch ex As Exception
-            'do we worry about failure while in failure or success while in failure?
+            'Closing flushes the data, so a failure here is reported too, unless writing had failed already
+            If Not hasErrors Then
+                tbStatus.Text = "Error writing file:" & vbCrLf & ex.Message
+                prevMessage = tbStatus.Text
+            End If
+            hasErrors = True
         End Try
         If Not hasErrors Then
             tbStatus.Text = "Successfully wrote save file!" & vbCrLf & "(" & file_name & ")"

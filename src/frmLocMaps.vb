@@ -36,8 +36,8 @@ Public Class frmLocMaps
         Else : gbNavigation.Visible = False
         End If
         ' Saved coordinates are only reused when this is the location already in the grid; any
-        ' other location starts the box at (0,0).
-        If locationCode = Form1.dgGeneral.Rows(2).Cells(1).Value Then
+        ' other location, or an empty cell, starts the box at (0,0).
+        If Not String.IsNullOrEmpty(Form1.dgGeneral.Rows(2).Cells(1).Value) AndAlso locationCode = Form1.dgGeneral.Rows(2).Cells(1).Value Then
             MovePositionBox(Form1.dgGeneral.Rows(0).Cells(1).Value, Form1.dgGeneral.Rows(1).Cells(1).Value)
         Else
             MovePositionBox()

@@ -17,7 +17,7 @@ Module Tests
         Run("choosing a character fills its tabs from the bytes", AddressOf ChoosingFillsTabs)
         Run("Commit writes the edited bytes back to the file", AddressOf CommitWrites)
         Run("removing a weapon packs the list", AddressOf RemovingWeaponPacks)
-        Run("a file with no characters is refused and the window locks again", AddressOf NoCharactersLocks)
+        Run("a file with no characters or too short is refused and the window locks again", AddressOf NoCharactersLocks)
         Run("connecting again asks first and Yes commits the open file", AddressOf ReconnectCommitsFirst)
         Run("renaming writes the name field and Clear Box leaves it", AddressOf RenameAndClear)
         Run("Skills/Resists edits write their bytes", AddressOf SkillsResistsWrite)
@@ -254,6 +254,10 @@ Module Tests
         Win.btnConnect.PerformClick()
         Same("Error", message, "message box")
         Same(False, Win.btnCommit.Enabled Or Win.TabControl1.Enabled, "unlocked")
+        File.WriteAllBytes(path, File.ReadAllBytes(NewSave("xeen3.sav")).Take(5000).ToArray())
+        Connect(path)
+        Same(False, Win.btnCommit.Enabled Or Win.TabControl1.Enabled, "unlocked by a file shorter than the save data")
+        Same(True, Win.tbStatus.Text.StartsWith("Error reading file:"), "status")
     End Sub
 
     Sub ReconnectCommitsFirst()
