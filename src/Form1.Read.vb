@@ -21,7 +21,7 @@ Partial Public Class Form1
 
 
     'Connect to a save file
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Click
+    Private Sub btnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Click
 
         'Basic handling for possible commit required - otherwise follow through with a regular load
         If connected = True Then
@@ -200,7 +200,7 @@ Partial Public Class Form1
         Me.LockForm()
 
         'Initializing zeroByteArray that is used for cleaning up strings 
-        Dim index As Object
+        Dim index As Integer
         ' Ten entries match the 10-byte name field of each character slot.
         For index = 0 To 9
             zeroByteArray(index) = zeroByte
@@ -237,11 +237,11 @@ Partial Public Class Form1
         'Default false
         BitArray = False
 
-        For index3 As Integer = 7 To 0 Step -1
+        For index As Integer = 7 To 0 Step -1
             ' Bits are tested from 128 down, so posFromL 0 means the 128 bit and posFromL 3 means
             ' the 16 bit, e.g. input 24 gives True for posFromL 3 and 4.
-            If input >= (2 ^ index3) Then
-                input -= 2 ^ index3
+            If input >= (2 ^ index) Then
+                input -= 2 ^ index
                 If posTracker = posFromL Then
                     BitArray = True
                     Exit For
@@ -319,13 +319,13 @@ Partial Public Class Form1
     Private Sub ReadCondition()
 
         'Read conditions
-        Dim offset2 As Integer
-        offset2 = charOffset + 335
-        For index2 As Object = 0 To 3
-            dgConditions.Rows(index2).Cells(1).Value = False
+        Dim offset As Integer
+        offset = charOffset + 335
+        For index As Integer = 0 To 3
+            dgConditions.Rows(index).Cells(1).Value = False
             ' Four condition bytes at charOffset + 335 to + 338; any nonzero value counts as set.
-            If dataArray(offset2 + index2) <> zeroByte Then
-                dgConditions.Rows(index2).Cells(1).Value = True
+            If dataArray(offset + index) <> zeroByte Then
+                dgConditions.Rows(index).Cells(1).Value = True
             End If
         Next
 
@@ -336,11 +336,11 @@ Partial Public Class Form1
     Private Sub ReadConditionExt()
 
         'Read spell status conditions
-        Dim offset2 As Integer
-        offset2 = charOffset + 323
-        For index2 As Integer = 0 To 11
+        Dim offset As Integer
+        offset = charOffset + 323
+        For index As Integer = 0 To 11
             ' Twelve raw bytes at charOffset + 323 to + 334, shown as numbers rather than flags.
-            dgConditionsExt.Rows(index2).Cells(1).Value = dataArray(offset2 + index2)
+            dgConditionsExt.Rows(index).Cells(1).Value = dataArray(offset + index)
         Next
 
     End Sub
@@ -691,7 +691,7 @@ Partial Public Class Form1
             tempStr = ""
 
             'Temp value to keep track of the current character
-            Dim index5 As Integer = 0
+            Dim position As Integer = 0
 
             'Setting required byte-offset of name string start
             offset = 3585 + (index * 354)
@@ -702,9 +702,9 @@ Partial Public Class Form1
             End If
 
             ' Names stop at the first zero byte or after 10 characters, whichever comes first.
-            Do Until dataArray(offset + index5) = zeroByte OrElse index5 >= 10
-                tempStr += Chr(dataArray(offset + index5))
-                index5 += 1
+            Do Until dataArray(offset + position) = zeroByte OrElse position >= 10
+                tempStr += Chr(dataArray(offset + position))
+                position += 1
             Loop
 
             'Adding result to listing of characters if there's actually anything in the array
@@ -812,11 +812,11 @@ Partial Public Class Form1
     'Function for setting the "charOffset" variable for reading the select character to memory
     Private Sub BuildCharOffset()
         Dim offsetString As String = cbChar.SelectedItem
-        Dim offsetString2 As Integer = offsetString.LastIndexOf("[") + 1
-        Dim offsetString3 As Integer = offsetString.LastIndexOf("]")
+        Dim startIndex As Integer = offsetString.LastIndexOf("[") + 1
+        Dim endIndex As Integer = offsetString.LastIndexOf("]")
         ' LastIndexOf picks the final bracket pair, so a name that itself contains brackets still
         ' parses, e.g. "Crag [Hack] [3939]" gives 3939.
-        offsetString = offsetString.Substring(offsetString2, offsetString3 - offsetString2)
+        offsetString = offsetString.Substring(startIndex, endIndex - startIndex)
         charOffset = Convert.ToInt32(offsetString)
     End Sub
 
@@ -837,13 +837,13 @@ Partial Public Class Form1
         Dim resultStr = tbNewName.Text
         ' All 10 name bytes are zeroed first so a shorter new name leaves no trailing characters
         ' of the old one.
-        For index As Object = 0 To 9
+        For index As Integer = 0 To 9
             dataArray(charOffset + index) = zeroByte
         Next
 
         'Set offset + n values to whatever is in the text string
         Dim characters() As Char = resultStr.ToCharArray()
-        For index As Object = 0 To characters.Length - 1
+        For index As Integer = 0 To characters.Length - 1
             ' Asc gives the ANSI code of each character, matching the Chr used when names are read
             ' in ReadChars.
             dataArray(charOffset + index) = Convert.ToByte(Asc(characters(index)))

@@ -1,6 +1,6 @@
 Public Class frmAbout
 
-    Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblVersion.Text = "v0.9.2 (2/24/16)"
     End Sub
 End Class
