@@ -507,7 +507,6 @@ Partial Public Class Form1
         Dim offset As Integer
         Dim cboCell As DataGridViewComboBoxCell
         Dim chkCell As DataGridViewCheckBoxCell
-        Dim col As Integer = e.ColumnIndex
         Dim temp As Byte
         Dim row As Integer = e.RowIndex
         offset = charOffset + posWeapon + row * 4

@@ -121,8 +121,6 @@ Partial Public Class Form1
     Private Sub ReadSaveFile(ByVal file_name As String, Optional ByVal current_index As Integer = 0)
 
         'Defining additional variables
-        Dim cloud_filename As String
-        Dim use_cloud As Boolean = False
         Dim data_file As System.IO.FileStream
         Dim data_reader As System.IO.BinaryReader
 
@@ -139,19 +137,11 @@ Partial Public Class Form1
             data_reader = New System.IO.BinaryReader(data_file)
             ' The whole file is held in dataArray; all reads and edits work on this copy rather
             ' than on the file.
-            ReDim dataArray(CInt(data_reader.BaseStream.Length() - 1))
             dataArray = data_reader.ReadBytes(CInt(data_reader.BaseStream.Length()))
             ' The party and the General rows are read at fixed offsets, the last of them the 4 bytes
             ' of Gems (bank), so a shorter file is refused here.
             If dataArray.Length < dgGeneral.Rows(8).Cells(3).Value + 4 Then Throw New IO.InvalidDataException("The file is too short to be a save file.")
             tbStatus.Text = "Connected to file: " + file_name
-
-            'Diagnostic code to make reading through both binary files on the 360 console easier
-            cloud_filename = file_name.ToLower()
-            cloud_filename = cloud_filename.Replace("dark", "xeen")
-            If Not cloud_filename = file_name.ToLower() Then
-                System.IO.File.Exists(cloud_filename)
-            End If
 
             connected = True
 
@@ -371,8 +361,8 @@ Partial Public Class Form1
         offset = charOffset + 342
 
         ' Two Int16 values at charOffset + 342 and + 344.
-        tbHP.Text = CInt(System.BitConverter.ToInt16(dataArray, offset))
-        tbSP.Text = CInt(System.BitConverter.ToInt16(dataArray, offset + 2))
+        tbHP.Text = System.BitConverter.ToInt16(dataArray, offset)
+        tbSP.Text = System.BitConverter.ToInt16(dataArray, offset + 2)
 
     End Sub
 
@@ -547,7 +537,6 @@ Partial Public Class Form1
         Dim resultB As Integer
         Dim localComboCell As DataGridViewComboBoxCell
         Dim CBLocalcell As DataGridViewCheckBoxCell
-        Dim CBLocalColumn As DataGridViewCheckBoxColumn
         Dim localComboCol As DataGridViewComboBoxColumn
 
         'Data in an 5-byte array for each of the character columns.
@@ -560,7 +549,6 @@ Partial Public Class Form1
             'Resetting all cells for update (defaults to first value and checkboxes are set to false)
             For index3 As Integer = 4 To 5
                 CBLocalcell = CType(dgWeapon.Rows(index).Cells(index3), DataGridViewCheckBoxCell)
-                CBLocalColumn = CType(dgWeapon.Columns(index3), DataGridViewCheckBoxColumn)
                 CBLocalcell.Value = False
             Next
 
@@ -582,8 +570,6 @@ Partial Public Class Form1
                     'the bit offset is for pos3) would simply be [(1.5*3^2)+(-5.5*x)+5]*8, or, posInBits/8.
                     'In other words, the only piece of non-working code which we need away from these coordinates
                     'going into the actual byte array to read data is two integers. 
-                    localComboCell = CType(dgWeapon.Rows(index).Cells(index2), DataGridViewComboBoxCell)
-                    localComboCol = CType(dgWeapon.Columns(index2), DataGridViewComboBoxColumn)
 
                     ' For index2 = 1, 2, 3 this gives 1, 0 and 2, so the three combo columns read
                     ' bytes 1, 0 and 2 of the weapon slot, in that order.
@@ -604,13 +590,11 @@ Partial Public Class Form1
                     If index2 = 3 Then
                         If resultB >= 128 Then
                             CBLocalcell = CType(dgWeapon.Rows(index).Cells(index2 + 1), DataGridViewCheckBoxCell)
-                            CBLocalColumn = CType(dgWeapon.Columns(index2 + 1), DataGridViewCheckBoxColumn)
                             CBLocalcell.Value = True
                             resultB = resultB - 128
                         End If
                         If resultB >= 64 Then
                             CBLocalcell = CType(dgWeapon.Rows(index).Cells(index2 + 2), DataGridViewCheckBoxCell)
-                            CBLocalColumn = CType(dgWeapon.Columns(index2 + 2), DataGridViewCheckBoxColumn)
                             CBLocalcell.Value = True
                             resultB = resultB - 64
                         End If

@@ -22,7 +22,6 @@ Public Class frmLocMaps
         ' from that image's size.
         pnlMap.Width = My.Resources.loc029.Width
         pnlMap.Height = My.Resources.loc029.Height
-        sections = 16 : offset = 16
         sections = Form1.offsetArray(locationCode - 1, 0)
         offset = Form1.offsetArray(locationCode - 1, 1)
         sectionX = (pnlMap.Width / sections)
