@@ -9,10 +9,10 @@ Partial Public Class Form1
     Public runningUpdate As Boolean
     Private file_name As String
     Private connected As Boolean
-    Private Const posWeapon As Integer = 166
-    Private Const posArmor As Integer = 202
-    Private Const posAcc As Integer = 238
-    Private Const posMisc As Integer = 274
+    Friend Const posWeapon As Integer = 166
+    Friend Const posArmor As Integer = 202
+    Friend Const posAcc As Integer = 238
+    Friend Const posMisc As Integer = 274
     Private zeroByteArray(9) As Byte
     Private Const version As String = "v0.9.2 (2/24/16)"
 #End Region

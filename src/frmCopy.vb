@@ -78,22 +78,22 @@ Public Class frmCopy
         End If
 
         If cbWeapons.Checked Then
-            CopyVals(166, 9, 3, 4)
+            CopyVals(Form1.posWeapon, 9, 3, 4)
             done += 1
         End If
 
         If cbArmor.Checked Then
-            CopyVals(202, 9, 3, 4)
+            CopyVals(Form1.posArmor, 9, 3, 4)
             done += 1
         End If
 
         If cbAccs.Checked Then
-            CopyVals(238, 9, 3, 4)
+            CopyVals(Form1.posAcc, 9, 3, 4)
             done += 1
         End If
 
         If cbMisc.Checked Then
-            CopyVals(274, 9, 3, 4)
+            CopyVals(Form1.posMisc, 9, 3, 4)
             done += 1
         End If
 
