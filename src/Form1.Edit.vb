@@ -632,22 +632,7 @@ Partial Public Class Form1
         Dim row As Integer = e.RowIndex
         offset = charOffset + 311 + row * 2
 
-        If String.IsNullOrEmpty(dgResist.Rows(row).Cells(1).Value) Then
-            dgResist.Rows(row).Cells(1).Value = 0
-        End If
-        If Not IsNumeric(dgResist.Rows(row).Cells(1).Value) Then
-            dgResist.Rows(row).Cells(1).Value = 0
-        End If
-
-        If dgResist.Rows(row).Cells(1).Value < 0 Then
-            dgResist.Rows(row).Cells(1).Value = 0
-        End If
-        If dgResist.Rows(row).Cells(1).Value > Short.MaxValue Then
-            dgResist.Rows(row).Cells(1).Value = Short.MaxValue
-        End If
-        Dim temp As Int16 = Convert.ToInt16(Convert.ToDouble(dgResist.Rows(row).Cells(1).Value))
-        'Mono raises CellValueChanged again even for an equal value, so only a different one is set
-        If Not temp.Equals(dgResist.Rows(row).Cells(1).Value) Then dgResist.Rows(row).Cells(1).Value = temp
+        Dim temp As Int16 = CorrectCell(dgResist.Rows(row).Cells(1), Short.MaxValue)
 
         bytes = System.BitConverter.GetBytes(temp)
 
